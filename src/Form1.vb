@@ -104,11 +104,11 @@ Application.ExecutablePath)
         End Try
     End Sub
 
-    Private Sub ヘルプHToolStripMenuItem1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ヘルプHToolStripMenuItem.MouseEnter
+    Private Sub ヘルプHToolStripMenuItem_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ヘルプHToolStripMenuItem.MouseEnter
         ToolStripStatusLabel1.Text = "CerebralPowerTrainingのヘルプを表示します。"
     End Sub
 
-    Private Sub ヘルプHToolStripMenuItem1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ヘルプHToolStripMenuItem.MouseLeave
+    Private Sub ヘルプHToolStripMenuItem_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ヘルプHToolStripMenuItem.MouseLeave
         ToolStripStatusLabel1.Text = ""
     End Sub
 
