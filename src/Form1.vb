@@ -242,7 +242,6 @@ Application.ExecutablePath)
                 ' As in Button4_Click, the ink colour is drawn first and the word second, both
                 ' from one Random.
                 Dim R As New Random
-                Dim C As Random = R
                 Dim iCount As Integer = R.Next(0, 4)
                 If iCount = 0 Then
                     Label3.ForeColor = Color.Red
@@ -257,7 +256,7 @@ Application.ExecutablePath)
                     Label3.ForeColor = Color.Blue
                 End If
 
-                Dim J As Integer = C.Next(0, 4)
+                Dim J As Integer = R.Next(0, 4)
                 If J = 0 Then
                     Label3.Text = "あか"
                     Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
@@ -425,11 +424,9 @@ Application.ExecutablePath)
             Else
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
-            ' A new Random is created and seeded from the clock on every pick. R and C are the
-            ' same instance, so the colour and the word come from two consecutive draws of one
-            ' sequence.
+            ' A new Random is created and seeded from the clock on every pick, so the colour and
+            ' the word come from two consecutive draws of one sequence.
             Dim R As New Random
-            Dim C As Random = R
             ' Next(0, 4) returns 0 to 3, mapped as 0 red, 1 green, 2 yellow, 3 blue. A new colour
             ' needs a larger upper bound, a new case here, a new word case and a new answer button
             ' and menu item that compare against it.
@@ -449,7 +446,7 @@ Application.ExecutablePath)
 
             ' The word is drawn separately from the ink, so the word and the ink agree in about
             ' one round in four. The mapping is 0 あか, 1 あお, 2 きいろ, 3 みどり.
-            Dim J As Integer = C.Next(0, 4)
+            Dim J As Integer = R.Next(0, 4)
             If J = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
@@ -494,7 +491,6 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim C As Random = R
             Dim iCount As Integer = R.Next(0, 4)
             If iCount = 0 Then
                 Label3.ForeColor = Color.Red
@@ -509,7 +505,7 @@ Application.ExecutablePath)
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = C.Next(0, 4)
+            Dim J As Integer = R.Next(0, 4)
             If J = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
@@ -552,7 +548,6 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim C As Random = R
             Dim iCount As Integer = R.Next(0, 4)
             If iCount = 0 Then
                 Label3.ForeColor = Color.Red
@@ -567,7 +562,7 @@ Application.ExecutablePath)
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = C.Next(0, 4)
+            Dim J As Integer = R.Next(0, 4)
             If J = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
@@ -610,8 +605,7 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim C As New Random
-            Dim iCount As Integer = C.Next(0, 4)
+            Dim iCount As Integer = R.Next(0, 4)
             If iCount = 0 Then
                 Label3.ForeColor = Color.Red
             End If
@@ -625,7 +619,7 @@ Application.ExecutablePath)
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = C.Next(0, 4)
+            Dim J As Integer = R.Next(0, 4)
             If J = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
@@ -701,7 +695,6 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim C As Random = R
             Dim iCount As Integer = R.Next(0, 4)
             If iCount = 0 Then
                 Label3.ForeColor = Color.Red
@@ -716,7 +709,7 @@ Application.ExecutablePath)
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = C.Next(0, 4)
+            Dim J As Integer = R.Next(0, 4)
             If J = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
@@ -761,7 +754,6 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim C As Random = R
             Dim iCount As Integer = R.Next(0, 4)
             If iCount = 0 Then
                 Label3.ForeColor = Color.Red
@@ -776,7 +768,7 @@ Application.ExecutablePath)
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = C.Next(0, 4)
+            Dim J As Integer = R.Next(0, 4)
             If J = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
@@ -821,7 +813,6 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim C As Random = R
             Dim iCount As Integer = R.Next(0, 4)
             If iCount = 0 Then
                 Label3.ForeColor = Color.Red
@@ -836,7 +827,7 @@ Application.ExecutablePath)
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = C.Next(0, 4)
+            Dim J As Integer = R.Next(0, 4)
             If J = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
@@ -881,8 +872,7 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim C As New Random
-            Dim iCount As Integer = C.Next(0, 4)
+            Dim iCount As Integer = R.Next(0, 4)
             If iCount = 0 Then
                 Label3.ForeColor = Color.Red
             End If
@@ -896,7 +886,7 @@ Application.ExecutablePath)
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = C.Next(0, 4)
+            Dim J As Integer = R.Next(0, 4)
             If J = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
@@ -963,7 +953,6 @@ Application.ExecutablePath)
 
 
                 Dim R As New Random
-                Dim C As Random = R
                 Dim iCount As Integer = R.Next(0, 4)
                 If iCount = 0 Then
                     Label3.ForeColor = Color.Red
@@ -978,7 +967,7 @@ Application.ExecutablePath)
                     Label3.ForeColor = Color.Blue
                 End If
 
-                Dim J As Integer = C.Next(0, 4)
+                Dim J As Integer = R.Next(0, 4)
                 If J = 0 Then
                     Label3.Text = "あか"
                     Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
