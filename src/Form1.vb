@@ -242,34 +242,34 @@ Application.ExecutablePath)
                 ' As in Button4_Click, the ink colour is drawn first and the word second, both
                 ' from one Random.
                 Dim R As New Random
-                Dim iCount As Integer = R.Next(0, 4)
-                If iCount = 0 Then
+                Dim colorIndex As Integer = R.Next(0, 4)
+                If colorIndex = 0 Then
                     Label3.ForeColor = Color.Red
                 End If
-                If iCount = 1 Then
+                If colorIndex = 1 Then
                     Label3.ForeColor = Color.Green
                 End If
-                If iCount = 2 Then
+                If colorIndex = 2 Then
                     Label3.ForeColor = Color.Yellow
                 End If
-                If iCount = 3 Then
+                If colorIndex = 3 Then
                     Label3.ForeColor = Color.Blue
                 End If
 
-                Dim J As Integer = R.Next(0, 4)
-                If J = 0 Then
+                Dim wordIndex As Integer = R.Next(0, 4)
+                If wordIndex = 0 Then
                     Label3.Text = "あか"
                     Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
                 End If
-                If J = 1 Then
+                If wordIndex = 1 Then
                     Label3.Text = "あお"
                     Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
                 End If
-                If J = 2 Then
+                If wordIndex = 2 Then
                     Label3.Text = "きいろ"
                     Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
                 End If
-                If J = 3 Then
+                If wordIndex = 3 Then
                     Label3.Text = "みどり"
                     Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
                 End If
@@ -430,38 +430,38 @@ Application.ExecutablePath)
             ' Next(0, 4) returns 0 to 3, mapped as 0 red, 1 green, 2 yellow, 3 blue. A new colour
             ' needs a larger upper bound, a new case here, a new word case and a new answer button
             ' and menu item that compare against it.
-            Dim iCount As Integer = R.Next(0, 4)
-            If iCount = 0 Then
+            Dim colorIndex As Integer = R.Next(0, 4)
+            If colorIndex = 0 Then
                 Label3.ForeColor = Color.Red
             End If
-            If iCount = 1 Then
+            If colorIndex = 1 Then
                 Label3.ForeColor = Color.Green
             End If
-            If iCount = 2 Then
+            If colorIndex = 2 Then
                 Label3.ForeColor = Color.Yellow
             End If
-            If iCount = 3 Then
+            If colorIndex = 3 Then
                 Label3.ForeColor = Color.Blue
             End If
 
             ' The word is drawn separately from the ink, so the word and the ink agree in about
             ' one round in four. The mapping is 0 あか, 1 あお, 2 きいろ, 3 みどり.
-            Dim J As Integer = R.Next(0, 4)
-            If J = 0 Then
+            Dim wordIndex As Integer = R.Next(0, 4)
+            If wordIndex = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 1 Then
+            If wordIndex = 1 Then
                 Label3.Text = "あお"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
             ' The three-character words use 48 point. The two-character words use 72 point, the
             ' same size the designer and the reset code give Label3.
-            If J = 2 Then
+            If wordIndex = 2 Then
                 Label3.Text = "きいろ"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 3 Then
+            If wordIndex = 3 Then
                 Label3.Text = "みどり"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
@@ -491,34 +491,34 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim iCount As Integer = R.Next(0, 4)
-            If iCount = 0 Then
+            Dim colorIndex As Integer = R.Next(0, 4)
+            If colorIndex = 0 Then
                 Label3.ForeColor = Color.Red
             End If
-            If iCount = 1 Then
+            If colorIndex = 1 Then
                 Label3.ForeColor = Color.Green
             End If
-            If iCount = 2 Then
+            If colorIndex = 2 Then
                 Label3.ForeColor = Color.Yellow
             End If
-            If iCount = 3 Then
+            If colorIndex = 3 Then
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = R.Next(0, 4)
-            If J = 0 Then
+            Dim wordIndex As Integer = R.Next(0, 4)
+            If wordIndex = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 1 Then
+            If wordIndex = 1 Then
                 Label3.Text = "あお"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 2 Then
+            If wordIndex = 2 Then
                 Label3.Text = "きいろ"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 3 Then
+            If wordIndex = 3 Then
                 Label3.Text = "みどり"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
@@ -548,34 +548,34 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim iCount As Integer = R.Next(0, 4)
-            If iCount = 0 Then
+            Dim colorIndex As Integer = R.Next(0, 4)
+            If colorIndex = 0 Then
                 Label3.ForeColor = Color.Red
             End If
-            If iCount = 1 Then
+            If colorIndex = 1 Then
                 Label3.ForeColor = Color.Green
             End If
-            If iCount = 2 Then
+            If colorIndex = 2 Then
                 Label3.ForeColor = Color.Yellow
             End If
-            If iCount = 3 Then
+            If colorIndex = 3 Then
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = R.Next(0, 4)
-            If J = 0 Then
+            Dim wordIndex As Integer = R.Next(0, 4)
+            If wordIndex = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 1 Then
+            If wordIndex = 1 Then
                 Label3.Text = "あお"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 2 Then
+            If wordIndex = 2 Then
                 Label3.Text = "きいろ"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 3 Then
+            If wordIndex = 3 Then
                 Label3.Text = "みどり"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
@@ -605,34 +605,34 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim iCount As Integer = R.Next(0, 4)
-            If iCount = 0 Then
+            Dim colorIndex As Integer = R.Next(0, 4)
+            If colorIndex = 0 Then
                 Label3.ForeColor = Color.Red
             End If
-            If iCount = 1 Then
+            If colorIndex = 1 Then
                 Label3.ForeColor = Color.Green
             End If
-            If iCount = 2 Then
+            If colorIndex = 2 Then
                 Label3.ForeColor = Color.Yellow
             End If
-            If iCount = 3 Then
+            If colorIndex = 3 Then
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = R.Next(0, 4)
-            If J = 0 Then
+            Dim wordIndex As Integer = R.Next(0, 4)
+            If wordIndex = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 1 Then
+            If wordIndex = 1 Then
                 Label3.Text = "あお"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 2 Then
+            If wordIndex = 2 Then
                 Label3.Text = "きいろ"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 3 Then
+            If wordIndex = 3 Then
                 Label3.Text = "みどり"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
@@ -695,34 +695,34 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim iCount As Integer = R.Next(0, 4)
-            If iCount = 0 Then
+            Dim colorIndex As Integer = R.Next(0, 4)
+            If colorIndex = 0 Then
                 Label3.ForeColor = Color.Red
             End If
-            If iCount = 1 Then
+            If colorIndex = 1 Then
                 Label3.ForeColor = Color.Green
             End If
-            If iCount = 2 Then
+            If colorIndex = 2 Then
                 Label3.ForeColor = Color.Yellow
             End If
-            If iCount = 3 Then
+            If colorIndex = 3 Then
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = R.Next(0, 4)
-            If J = 0 Then
+            Dim wordIndex As Integer = R.Next(0, 4)
+            If wordIndex = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 1 Then
+            If wordIndex = 1 Then
                 Label3.Text = "あお"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 2 Then
+            If wordIndex = 2 Then
                 Label3.Text = "きいろ"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 3 Then
+            If wordIndex = 3 Then
                 Label3.Text = "みどり"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
@@ -754,34 +754,34 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim iCount As Integer = R.Next(0, 4)
-            If iCount = 0 Then
+            Dim colorIndex As Integer = R.Next(0, 4)
+            If colorIndex = 0 Then
                 Label3.ForeColor = Color.Red
             End If
-            If iCount = 1 Then
+            If colorIndex = 1 Then
                 Label3.ForeColor = Color.Green
             End If
-            If iCount = 2 Then
+            If colorIndex = 2 Then
                 Label3.ForeColor = Color.Yellow
             End If
-            If iCount = 3 Then
+            If colorIndex = 3 Then
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = R.Next(0, 4)
-            If J = 0 Then
+            Dim wordIndex As Integer = R.Next(0, 4)
+            If wordIndex = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 1 Then
+            If wordIndex = 1 Then
                 Label3.Text = "あお"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 2 Then
+            If wordIndex = 2 Then
                 Label3.Text = "きいろ"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 3 Then
+            If wordIndex = 3 Then
                 Label3.Text = "みどり"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
@@ -813,34 +813,34 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim iCount As Integer = R.Next(0, 4)
-            If iCount = 0 Then
+            Dim colorIndex As Integer = R.Next(0, 4)
+            If colorIndex = 0 Then
                 Label3.ForeColor = Color.Red
             End If
-            If iCount = 1 Then
+            If colorIndex = 1 Then
                 Label3.ForeColor = Color.Green
             End If
-            If iCount = 2 Then
+            If colorIndex = 2 Then
                 Label3.ForeColor = Color.Yellow
             End If
-            If iCount = 3 Then
+            If colorIndex = 3 Then
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = R.Next(0, 4)
-            If J = 0 Then
+            Dim wordIndex As Integer = R.Next(0, 4)
+            If wordIndex = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 1 Then
+            If wordIndex = 1 Then
                 Label3.Text = "あお"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 2 Then
+            If wordIndex = 2 Then
                 Label3.Text = "きいろ"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 3 Then
+            If wordIndex = 3 Then
                 Label3.Text = "みどり"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
@@ -872,34 +872,34 @@ Application.ExecutablePath)
                 Label9.Text = CDbl(Label9.Text) - 1
             End If
             Dim R As New Random
-            Dim iCount As Integer = R.Next(0, 4)
-            If iCount = 0 Then
+            Dim colorIndex As Integer = R.Next(0, 4)
+            If colorIndex = 0 Then
                 Label3.ForeColor = Color.Red
             End If
-            If iCount = 1 Then
+            If colorIndex = 1 Then
                 Label3.ForeColor = Color.Green
             End If
-            If iCount = 2 Then
+            If colorIndex = 2 Then
                 Label3.ForeColor = Color.Yellow
             End If
-            If iCount = 3 Then
+            If colorIndex = 3 Then
                 Label3.ForeColor = Color.Blue
             End If
 
-            Dim J As Integer = R.Next(0, 4)
-            If J = 0 Then
+            Dim wordIndex As Integer = R.Next(0, 4)
+            If wordIndex = 0 Then
                 Label3.Text = "あか"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 1 Then
+            If wordIndex = 1 Then
                 Label3.Text = "あお"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 2 Then
+            If wordIndex = 2 Then
                 Label3.Text = "きいろ"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
-            If J = 3 Then
+            If wordIndex = 3 Then
                 Label3.Text = "みどり"
                 Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
             End If
@@ -953,34 +953,34 @@ Application.ExecutablePath)
 
 
                 Dim R As New Random
-                Dim iCount As Integer = R.Next(0, 4)
-                If iCount = 0 Then
+                Dim colorIndex As Integer = R.Next(0, 4)
+                If colorIndex = 0 Then
                     Label3.ForeColor = Color.Red
                 End If
-                If iCount = 1 Then
+                If colorIndex = 1 Then
                     Label3.ForeColor = Color.Green
                 End If
-                If iCount = 2 Then
+                If colorIndex = 2 Then
                     Label3.ForeColor = Color.Yellow
                 End If
-                If iCount = 3 Then
+                If colorIndex = 3 Then
                     Label3.ForeColor = Color.Blue
                 End If
 
-                Dim J As Integer = R.Next(0, 4)
-                If J = 0 Then
+                Dim wordIndex As Integer = R.Next(0, 4)
+                If wordIndex = 0 Then
                     Label3.Text = "あか"
                     Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
                 End If
-                If J = 1 Then
+                If wordIndex = 1 Then
                     Label3.Text = "あお"
                     Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 72, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
                 End If
-                If J = 2 Then
+                If wordIndex = 2 Then
                     Label3.Text = "きいろ"
                     Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
                 End If
-                If J = 3 Then
+                If wordIndex = 3 Then
                     Label3.Text = "みどり"
                     Label3.Font = New Font("ＨＧｺﾞｼｯｸE-PRO", 48, FontStyle.Bold, GraphicsUnit.Point, CType(128, Byte))
                 End If
